@@ -10,7 +10,7 @@ Partial Public Class ePm
     ''' the fields searched, and if none is checked nothing is searched. Query and fields are
     ''' lowercased and stripped of accents before a substring test.
     ''' </summary>
-    Private Sub SLTextBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub SLTextBox_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles SLTextBox.KeyDown
 
         ' Set for every key, not just Enter. Every path through this handler falls through to the
         ' reset at the end, so an early Return added here would leave the wait cursor showing.

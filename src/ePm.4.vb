@@ -10,7 +10,7 @@ Partial Public Class ePm
     ''' Runs the search for whichever field option is checked. Each branch builds the same
     ''' six-column table and differs only in which fields are matched against the search text.
     ''' </summary>
-    Private Sub GoButton_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub GoButton_Click(sender As System.Object, e As System.EventArgs) Handles GoButton.Click
         ' The wait cursor stays until the method reaches its last line.
         Me.Cursor = Cursors.WaitCursor
         ' VB treats a String compared with Nothing as equal to "", so an empty box does nothing.

@@ -8,7 +8,7 @@ Partial Public Class ePm
     ''' Copies each selected search row into ptable; the other add handlers repeat this against
     ''' iPDataGrid or ListBox1 and must stay in step with it.
     ''' </summary>
-    Private Sub AddTPToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddTPToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddTPToolStripButton.Click
         For x = 0 To (iPDataGrid.RowCount - 1)
             If (iPDataGrid.Rows(x).Selected = True) Then
                 ' Each selected row needs a value in all six named cells; a DBNull value becomes
@@ -44,7 +44,7 @@ Partial Public Class ePm
     ''' Writes the playlist as tab-separated text with a header line and one CRLF-ended line per
     ''' visible row.
     ''' </summary>
-    Private Sub EToolStripButton_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EToolStripButton_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EToolStripButton.Click
         ' Column order here must match the cell order below, or headers and values no longer line
         ' up.
         RichTextBox.Text = "Name" & vbTab & "Time" & vbTab & "Artist" & vbTab & "Album" & vbTab & "Genre" & vbTab & "Location" & vbCrLf
@@ -84,7 +84,7 @@ Partial Public Class ePm
 
     End Sub
 
-    Private Sub ClearToolStripButton_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ClearToolStripButton_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearToolStripButton.Click
         ' DataSource is typed Object, so clear() is bound at run time; the bound source must have
         ' a Clear method.
         iPDataGrid.DataSource.clear()
@@ -98,7 +98,7 @@ Partial Public Class ePm
     ''' Enables the playlist actions by parsing no number; any text other than "0 Items" counts as
     ''' non-empty.
     ''' </summary>
-    Private Sub NPToolStripLabel_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NPToolStripLabel_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NPToolStripLabel.TextChanged
         ' TextChanged fires only when the text really changes, so writing the same count leaves
         ' the buttons as they are.
         If NPToolStripLabel.Text <> "0 Items" Then
@@ -116,7 +116,7 @@ Partial Public Class ePm
     ''' Same rule as NPToolStripLabel_TextChanged, applied to the search list and its add and clear
     ''' commands.
     ''' </summary>
-    Private Sub SToolStripLabel_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SToolStripLabel_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SToolStripLabel.TextChanged
         If SToolStripLabel.Text <> "0 Items" Then
             AddTPToolStripButton.Enabled = True
             ClearToolStripButton.Enabled = True
@@ -128,7 +128,7 @@ Partial Public Class ePm
         End If
     End Sub
 
-    Private Sub ListBox1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub ListBox1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles ListBox1.CellDoubleClick
         For x = 0 To (ListBox1.RowCount - 1)
 
             If (ListBox1.Rows(x).Selected = True) Then
@@ -151,26 +151,26 @@ Partial Public Class ePm
         Next
     End Sub
 
-    Private Sub ListBox1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ListBox1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox1.LostFocus
         ListBox1.ClearSelection()
     End Sub
 
-    Private Sub NPDataGridView_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub NPDataGridView_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles NPDataGridView.LostFocus
         NPDataGridView.ClearSelection()
     End Sub
 
-    Private Sub iPDatagrid_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub iPDatagrid_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles iPDataGrid.LostFocus
         iPDataGrid.ClearSelection()
     End Sub
 
-    Private Sub ClearPlaylistToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ClearPlaylistToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearPlaylistToolStripMenuItem.Click
         ' Empties the bound ptable through late binding; the label update below then disables
         ' removal, export and clear.
         NPDataGridView.DataSource.clear()
         NPToolStripLabel.Text = NPDataGridView.RowCount & " Items"
     End Sub
 
-    Private Sub ClearSearchToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ClearSearchToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearSearchToolStripMenuItem.Click
         iPDataGrid.DataSource.clear()
         SLTextBox.Clear()
         SToolStripLabel.Text = iPDataGrid.RowCount & " Items"
@@ -178,11 +178,11 @@ Partial Public Class ePm
         SLTextBox.Focus()
     End Sub
 
-    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
         Me.Close()
     End Sub
 
-    Private Sub iLAdd2PToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iLAdd2PToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iLAdd2PToolStripButton.Click
         For x = 0 To (ListBox1.RowCount - 1)
 
             If (ListBox1.Rows(x).Selected = True) Then
@@ -212,7 +212,7 @@ Partial Public Class ePm
     Private Sub ePm_Layout(ByVal sender As Object, ByVal e As System.Windows.Forms.LayoutEventArgs) Handles Me.Layout
         SLTextBox.Focus()
     End Sub
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
 
         ' If the box is already open, Show changes nothing visible; BringToFront raises it above
         ' the main form.
@@ -224,7 +224,7 @@ Partial Public Class ePm
     ''' <summary>
     ''' Removes the selected playlist rows, then rebinds and restores the column layout and count.
     ''' </summary>
-    Private Sub NPRFPToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NPRFPToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NPRFPToolStripButton.Click
         For Each row As System.Windows.Forms.DataGridViewRow In NPDataGridView.SelectedRows
             NPDataGridView.Rows.Remove(row)
         Next
@@ -239,7 +239,7 @@ Partial Public Class ePm
 
     End Sub
 
-    Private Sub iLAdd2NPToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub iLAdd2NPToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iLAdd2NPToolStripMenuItem.Click
         For x = 0 To (ListBox1.RowCount - 1)
             If (ListBox1.Rows(x).Selected = True) Then
                 Dim strName As String = ListBox1.Rows(x).Cells("Name").Value.ToString
@@ -262,7 +262,7 @@ Partial Public Class ePm
         Next
     End Sub
 
-    Private Sub SRAdd2NPToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SRAdd2NPToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SRAdd2NPToolStripMenuItem.Click
         For x = 0 To (iPDataGrid.RowCount - 1)
 
             If (iPDataGrid.Rows(x).Selected = True) Then
@@ -286,7 +286,7 @@ Partial Public Class ePm
         Next
     End Sub
 
-    Private Sub iPDataGrid_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub iPDataGrid_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles iPDataGrid.CellDoubleClick
         For x = 0 To (iPDataGrid.RowCount - 1)
             If (iPDataGrid.Rows(x).Selected = True) Then
                 Dim strName As String = iPDataGrid.Rows(x).Cells("Name").Value.ToString
@@ -308,7 +308,7 @@ Partial Public Class ePm
         Next
     End Sub
 
-    Private Sub NPDataGridView_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub NPDataGridView_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles NPDataGridView.CellDoubleClick
         For Each row As System.Windows.Forms.DataGridViewRow In NPDataGridView.SelectedRows
             NPDataGridView.Rows.Remove(row)
         Next
@@ -333,11 +333,11 @@ Partial Public Class ePm
         End If
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
         iTunesFileLocator.Show()
     End Sub
 
-    Private Sub HowDoIToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HowDoIToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HowDoIToolStripMenuItem.Click
         Help.Show()
     End Sub
 
