@@ -226,7 +226,7 @@ Partial Public Class ePm
     ''' </summary>
     Private Sub NPRFPToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NPRFPToolStripButton.Click
         For Each row As System.Windows.Forms.DataGridViewRow In NPDataGridView.SelectedRows
-            NPDataGridView.Rows.Remove(row)
+            row.DataBoundItem.Delete()
         Next
         NPDataGridView.DataSource = ptable
         With NPDataGridView
@@ -310,7 +310,7 @@ Partial Public Class ePm
 
     Private Sub NPDataGridView_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles NPDataGridView.CellDoubleClick
         For Each row As System.Windows.Forms.DataGridViewRow In NPDataGridView.SelectedRows
-            NPDataGridView.Rows.Remove(row)
+            row.DataBoundItem.Delete()
         Next
         NPDataGridView.DataSource = ptable
         With NPDataGridView
