@@ -32,7 +32,15 @@ Partial Public Class ePm
             ' With no resolver, the external DTD named in the file's DOCTYPE is not fetched, so
             ' loading needs no network access.
             xmlDoc.XmlResolver = Nothing
-            xmlDoc.Load(iPath)
+            ' A malformed file is reported, and the link lets the user load another one.
+            Try
+                xmlDoc.Load(iPath)
+            Catch ex As Exception
+                Me.Cursor = Cursors.Default
+                LinkLabel1.Visible = True
+                MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+                Exit Sub
+            End Try
             'Get the list of items in the iTunes library. 'dict' elements contain song info 
             Dim xNodeList As XmlNodeList
             ' Each dict three levels under the plist root is treated as one song. Dicts nested
@@ -102,7 +110,7 @@ Partial Public Class ePm
             ' branch hides it.
             If ListBox1.RowCount = 0 Then Label2.Visible = True
         End If
-        ' This runs on both branches.
+        ' This runs on both branches, but not after a load error above.
         iTunesFileLocator.BringToFront()
     End Sub
 

@@ -34,7 +34,15 @@ Public Class iTunesFileLocator
         ' network access.
         d.XmlResolver = Nothing
 
-        d.Load(TextBox1.Text)
+        ' An empty path or a missing or malformed file leaves the loader open to try again.
+        Try
+            d.Load(TextBox1.Text)
+        Catch ex As Exception
+            Cursor = Cursors.Default
+            ePm.LinkLabel1.Visible = True
+            MsgBox(ex.Message, MsgBoxStyle.Exclamation)
+            Exit Sub
+        End Try
         ' Each dict three levels down is one track entry and becomes one row.
         Tracks = d.SelectNodes("plist/dict/dict/dict")
 

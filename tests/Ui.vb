@@ -72,6 +72,13 @@ Module Ui
         t.Start()
     End Sub
 
+    ''' <summary>
+    ''' Closes the message box that the caller is about to show.
+    ''' </summary>
+    Sub CloseMessageLater()
+        Later(Sub() Application.OpenForms(Application.OpenForms.Count - 1).Close())
+    End Sub
+
     Sub CloseAll()
         For Each f In Application.OpenForms.Cast(Of Form)().ToArray()
             f.Dispose()

@@ -41,7 +41,7 @@ Public Class ePmTests
     End Sub
 
     <Fact>
-    Sub Start_WithoutLibraryShowsTheLinkAndWithAnEmptyOneTheNotice()
+    Sub Start_WithoutLibraryOrWithAMalformedOneShowsTheLinkAndWithAnEmptyOneTheNotice()
         Dim f = StartWith(Nothing)
         Assert.True(f.LinkLabel1.Visible)
         Assert.False(f.Label2.Visible)
@@ -50,14 +50,24 @@ Public Class ePmTests
         Assert.False(f.LinkLabel1.Visible)
         Assert.True(f.Label2.Visible)
         Assert.Equal("0 Items", f.ILToolStripLabel.Text)
+        f.Dispose()
+        CloseMessageLater()
+        f = StartWith("<plist><dict>")
+        Assert.True(f.LinkLabel1.Visible)
+        Assert.Equal(Cursors.Default, f.Cursor)
     End Sub
 
     <Fact>
-    Sub Loader_LinkOpensItAndOkFillsTheLibrary()
+    Sub Loader_LinkOpensItOkReportsABadPathThenFillsTheLibrary()
         Dim f = StartWith(Nothing)
         Raise(f.LinkLabel1, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(f.LinkLabel1.Links(0)))
         Dim loader = Forms.iTunesFileLocator
         Assert.True(loader.Visible)
+        CloseMessageLater()
+        loader.OKButton.PerformClick()
+        Assert.True(loader.Visible)
+        Assert.True(f.LinkLabel1.Visible)
+        Assert.Equal(Cursors.Default, loader.Cursor)
         loader.TextBox1.Text = LibraryFile
         loader.OKButton.PerformClick()
         Assert.Equal(AllTracks, Names(f.ListBox1))
