@@ -144,37 +144,36 @@ Partial Public Class ePm
 
                         End If
 
-                        'transfers to the grid
-                        With iPDataGrid
-
-                            ' This block runs once per library row and rebinds the grid to the
-                            ' same table each time. When ListBox1 has no rows it never runs, so
-                            ' the grid, count and notice keep their previous state.
-                            .DataSource = dt
-                            ' Column lookups by name work only after binding, once the grid has
-                            ' generated its columns from the table's column names.
-                            .Columns("Name").Width = 300
-                            .Columns("Genre").Width = 75
-                            ' Hidden, not removed, so Time and Location stay in each bound row.
-                            .Columns("Time").Visible = False
-                            .Columns("Location").Visible = False
-
-                        End With
-
-                        ' The count comes from the grid, not from dt.
-                        SToolStripLabel.Text = iPDataGrid.RowCount & " Items"
-
-                        'clears selections on the grid
-                        iPDataGrid.ClearSelection()
-
-                        ' The notice is shown only when the grid has no rows.
-                        If iPDataGrid.RowCount = 0 Then
-                            NoResultsLabel.Visible = True
-                        Else
-                            NoResultsLabel.Visible = False
-                        End If
-
                     Next
+
+                    'transfers to the grid
+                    With iPDataGrid
+
+                        ' This block runs once the row loop is done, so an empty library
+                        ' also clears the previous results.
+                        .DataSource = dt
+                        ' Column lookups by name work only after binding, once the grid has
+                        ' generated its columns from the table's column names.
+                        .Columns("Name").Width = 300
+                        .Columns("Genre").Width = 75
+                        ' Hidden, not removed, so Time and Location stay in each bound row.
+                        .Columns("Time").Visible = False
+                        .Columns("Location").Visible = False
+
+                    End With
+
+                    ' The count comes from the grid, not from dt.
+                    SToolStripLabel.Text = iPDataGrid.RowCount & " Items"
+
+                    'clears selections on the grid
+                    iPDataGrid.ClearSelection()
+
+                    ' The notice is shown only when the grid has no rows.
+                    If iPDataGrid.RowCount = 0 Then
+                        NoResultsLabel.Visible = True
+                    Else
+                        NoResultsLabel.Visible = False
+                    End If
 
                 Else
 
@@ -239,30 +238,30 @@ Partial Public Class ePm
                             End If
                         End If
 
-                        'transfers to the grid
-                        With iPDataGrid
-
-                            ' Same binding, sizing and status steps as the All search, repeated
-                            ' once per library row.
-                            .DataSource = dt
-                            .Columns("Name").Width = 300
-                            .Columns("Genre").Width = 75
-                            .Columns("Time").Visible = False
-                            .Columns("Location").Visible = False
-
-                        End With
-
-                        SToolStripLabel.Text = iPDataGrid.RowCount & " Items"
-
-                        'clears selections on the grid
-                        iPDataGrid.ClearSelection()
-
-                        If iPDataGrid.RowCount = 0 Then
-                            NoResultsLabel.Visible = True
-                        Else
-                            NoResultsLabel.Visible = False
-                        End If
                     Next
+
+                    'transfers to the grid
+                    With iPDataGrid
+
+                        ' Same binding, sizing and status steps as the All search.
+                        .DataSource = dt
+                        .Columns("Name").Width = 300
+                        .Columns("Genre").Width = 75
+                        .Columns("Time").Visible = False
+                        .Columns("Location").Visible = False
+
+                    End With
+
+                    SToolStripLabel.Text = iPDataGrid.RowCount & " Items"
+
+                    'clears selections on the grid
+                    iPDataGrid.ClearSelection()
+
+                    If iPDataGrid.RowCount = 0 Then
+                        NoResultsLabel.Visible = True
+                    Else
+                        NoResultsLabel.Visible = False
+                    End If
 
                 Else
 
@@ -328,29 +327,29 @@ Partial Public Class ePm
 
                         End If
 
-                        'transfers to the grid
-                        With iPDataGrid
-
-                            .DataSource = dt
-                            .Columns("Name").Width = 300
-                            .Columns("Genre").Width = 75
-                            .Columns("Time").Visible = False
-                            .Columns("Location").Visible = False
-
-                        End With
-
-                        SToolStripLabel.Text = iPDataGrid.RowCount & " Items"
-
-                        'clears selections on the grid
-                        iPDataGrid.ClearSelection()
-
-                        If iPDataGrid.RowCount = 0 Then
-                            NoResultsLabel.Visible = True
-                        Else
-                            NoResultsLabel.Visible = False
-                        End If
-
                     Next
+
+                    'transfers to the grid
+                    With iPDataGrid
+
+                        .DataSource = dt
+                        .Columns("Name").Width = 300
+                        .Columns("Genre").Width = 75
+                        .Columns("Time").Visible = False
+                        .Columns("Location").Visible = False
+
+                    End With
+
+                    SToolStripLabel.Text = iPDataGrid.RowCount & " Items"
+
+                    'clears selections on the grid
+                    iPDataGrid.ClearSelection()
+
+                    If iPDataGrid.RowCount = 0 Then
+                        NoResultsLabel.Visible = True
+                    Else
+                        NoResultsLabel.Visible = False
+                    End If
 
                 Else
 
@@ -417,30 +416,30 @@ Partial Public Class ePm
 
                         End If
 
-                        'transfers to the grid
-                        With iPDataGrid
-
-                            .DataSource = dt
-                            .Columns("Name").Width = 300
-                            .Columns("Genre").Width = 75
-                            .Columns("Time").Visible = False
-                            .Columns("Location").Visible = False
-
-                        End With
-
-                        SToolStripLabel.Text = iPDataGrid.RowCount & " Items"
-
-                        'clears selections on the grid
-                        iPDataGrid.ClearSelection()
-
-
-                        If iPDataGrid.RowCount = 0 Then
-                            NoResultsLabel.Visible = True
-                        Else
-                            NoResultsLabel.Visible = False
-                        End If
-
                     Next
+
+                    'transfers to the grid
+                    With iPDataGrid
+
+                        .DataSource = dt
+                        .Columns("Name").Width = 300
+                        .Columns("Genre").Width = 75
+                        .Columns("Time").Visible = False
+                        .Columns("Location").Visible = False
+
+                    End With
+
+                    SToolStripLabel.Text = iPDataGrid.RowCount & " Items"
+
+                    'clears selections on the grid
+                    iPDataGrid.ClearSelection()
+
+
+                    If iPDataGrid.RowCount = 0 Then
+                        NoResultsLabel.Visible = True
+                    Else
+                        NoResultsLabel.Visible = False
+                    End If
 
                 Else
 
@@ -507,29 +506,29 @@ Partial Public Class ePm
 
                         End If
 
-                        'transfers to the grid
-                        With iPDataGrid
-
-                            .DataSource = dt
-                            .Columns("Name").Width = 300
-                            .Columns("Genre").Width = 75
-                            .Columns("Time").Visible = False
-                            .Columns("Location").Visible = False
-
-                        End With
-
-                        SToolStripLabel.Text = iPDataGrid.RowCount & " Items"
-
-                        'clears selections on the grid
-                        iPDataGrid.ClearSelection()
-
-                        If iPDataGrid.RowCount = 0 Then
-                            NoResultsLabel.Visible = True
-                        Else
-                            NoResultsLabel.Visible = False
-                        End If
-
                     Next
+
+                    'transfers to the grid
+                    With iPDataGrid
+
+                        .DataSource = dt
+                        .Columns("Name").Width = 300
+                        .Columns("Genre").Width = 75
+                        .Columns("Time").Visible = False
+                        .Columns("Location").Visible = False
+
+                    End With
+
+                    SToolStripLabel.Text = iPDataGrid.RowCount & " Items"
+
+                    'clears selections on the grid
+                    iPDataGrid.ClearSelection()
+
+                    If iPDataGrid.RowCount = 0 Then
+                        NoResultsLabel.Visible = True
+                    Else
+                        NoResultsLabel.Visible = False
+                    End If
 
                 End If
 

@@ -129,33 +129,31 @@ Partial Public Class ePm
                     sdt.Rows.Add(matchName, matchTime, matchArtist, matchAlbum, matchGenre, matchLocation)
                 End If
 
-                ' This block sits inside the row loop, so the grid is rebound, restyled and
-                ' recounted once per library row. Only the state after the last row is what the
-                ' user sees. If ListBox1 has no rows, this block never runs, and the grid, item
-                ' count and notice keep whatever the previous search left.
-                iPDataGrid.DataSource = sdt
-                With iPDataGrid
-                    .Columns("Name").Width = 300
-                    .Columns("Genre").Width = 75
-                    ' Time and Location travel with each match but stay hidden.
-                    .Columns("Time").Visible = False
-                    .Columns("Location").Visible = False
-                End With
-
-                ' Counts grid rows, so it has to come after the rebinding above.
-                SToolStripLabel.Text = iPDataGrid.RowCount & " Items"
-                ' Clears any selection left by rebinding, so no result starts out highlighted.
-                iPDataGrid.ClearSelection()
-
-
-                ' The notice is shown exactly when the count reads zero.
-                If iPDataGrid.RowCount = 0 Then
-                    NoResultsLabel.Visible = True
-                Else
-                    NoResultsLabel.Visible = False
-                End If
-
             Next
+
+            ' The grid is rebound, restyled and recounted once the row loop is done, so an empty
+            ' library also clears the previous results.
+            iPDataGrid.DataSource = sdt
+            With iPDataGrid
+                .Columns("Name").Width = 300
+                .Columns("Genre").Width = 75
+                ' Time and Location travel with each match but stay hidden.
+                .Columns("Time").Visible = False
+                .Columns("Location").Visible = False
+            End With
+
+            ' Counts grid rows, so it has to come after the rebinding above.
+            SToolStripLabel.Text = iPDataGrid.RowCount & " Items"
+            ' Clears any selection left by rebinding, so no result starts out highlighted.
+            iPDataGrid.ClearSelection()
+
+
+            ' The notice is shown exactly when the count reads zero.
+            If iPDataGrid.RowCount = 0 Then
+                NoResultsLabel.Visible = True
+            Else
+                NoResultsLabel.Visible = False
+            End If
 
         ElseIf SRadio.Checked Then
             ' Song name only; otherwise the same steps as the all-fields branch.
@@ -212,25 +210,25 @@ Partial Public Class ePm
 
                 End If
 
-                iPDataGrid.DataSource = sdt
-                With iPDataGrid
-                    .Columns("Name").Width = 300
-                    .Columns("Genre").Width = 75
-                    .Columns("Time").Visible = False
-                    .Columns("Location").Visible = False
-                End With
-
-                SToolStripLabel.Text = iPDataGrid.RowCount & " Items"
-                iPDataGrid.ClearSelection()
-
-
-                If iPDataGrid.RowCount = 0 Then
-                    NoResultsLabel.Visible = True
-                Else
-                    NoResultsLabel.Visible = False
-                End If
-
             Next
+
+            iPDataGrid.DataSource = sdt
+            With iPDataGrid
+                .Columns("Name").Width = 300
+                .Columns("Genre").Width = 75
+                .Columns("Time").Visible = False
+                .Columns("Location").Visible = False
+            End With
+
+            SToolStripLabel.Text = iPDataGrid.RowCount & " Items"
+            iPDataGrid.ClearSelection()
+
+
+            If iPDataGrid.RowCount = 0 Then
+                NoResultsLabel.Visible = True
+            Else
+                NoResultsLabel.Visible = False
+            End If
 
         ElseIf ARRadio.Checked Then
             ' Artist only; otherwise the same steps as the all-fields branch.
@@ -285,25 +283,25 @@ Partial Public Class ePm
 
                 End If
 
-                iPDataGrid.DataSource = sdt
-                With iPDataGrid
-                    .Columns("Name").Width = 300
-                    .Columns("Genre").Width = 75
-                    .Columns("Time").Visible = False
-                    .Columns("Location").Visible = False
-                End With
-
-                SToolStripLabel.Text = iPDataGrid.RowCount & " Items"
-                iPDataGrid.ClearSelection()
-
-
-                If iPDataGrid.RowCount = 0 Then
-                    NoResultsLabel.Visible = True
-                Else
-                    NoResultsLabel.Visible = False
-                End If
-
             Next
+
+            iPDataGrid.DataSource = sdt
+            With iPDataGrid
+                .Columns("Name").Width = 300
+                .Columns("Genre").Width = 75
+                .Columns("Time").Visible = False
+                .Columns("Location").Visible = False
+            End With
+
+            SToolStripLabel.Text = iPDataGrid.RowCount & " Items"
+            iPDataGrid.ClearSelection()
+
+
+            If iPDataGrid.RowCount = 0 Then
+                NoResultsLabel.Visible = True
+            Else
+                NoResultsLabel.Visible = False
+            End If
 
         ElseIf ALRadio.Checked Then
             ' Album only; otherwise the same steps as the all-fields branch.
@@ -358,25 +356,25 @@ Partial Public Class ePm
 
                 End If
 
-                iPDataGrid.DataSource = sdt
-                With iPDataGrid
-                    .Columns("Name").Width = 300
-                    .Columns("Genre").Width = 75
-                    .Columns("Time").Visible = False
-                    .Columns("Location").Visible = False
-                End With
-
-                SToolStripLabel.Text = iPDataGrid.RowCount & " Items"
-                iPDataGrid.ClearSelection()
-
-
-                If iPDataGrid.RowCount = 0 Then
-                    NoResultsLabel.Visible = True
-                Else
-                    NoResultsLabel.Visible = False
-                End If
-
             Next
+
+            iPDataGrid.DataSource = sdt
+            With iPDataGrid
+                .Columns("Name").Width = 300
+                .Columns("Genre").Width = 75
+                .Columns("Time").Visible = False
+                .Columns("Location").Visible = False
+            End With
+
+            SToolStripLabel.Text = iPDataGrid.RowCount & " Items"
+            iPDataGrid.ClearSelection()
+
+
+            If iPDataGrid.RowCount = 0 Then
+                NoResultsLabel.Visible = True
+            Else
+                NoResultsLabel.Visible = False
+            End If
 
         ElseIf GRadio.Checked Then
             ' Genre only; otherwise the same steps as the all-fields branch.
@@ -430,24 +428,24 @@ Partial Public Class ePm
                     sdt.Rows.Add(matchName, matchTime, matchArtist, matchAlbum, matchGenre, matchLocation)
                 End If
 
-                iPDataGrid.DataSource = sdt
-                With iPDataGrid
-                    .Columns("Name").Width = 300
-                    .Columns("Genre").Width = 75
-                    .Columns("Time").Visible = False
-                    .Columns("Location").Visible = False
-                End With
-
-                SToolStripLabel.Text = iPDataGrid.RowCount & " Items"
-                iPDataGrid.ClearSelection()
-
-                If iPDataGrid.RowCount = 0 Then
-                    NoResultsLabel.Visible = True
-                Else
-                    NoResultsLabel.Visible = False
-                End If
-
             Next
+
+            iPDataGrid.DataSource = sdt
+            With iPDataGrid
+                .Columns("Name").Width = 300
+                .Columns("Genre").Width = 75
+                .Columns("Time").Visible = False
+                .Columns("Location").Visible = False
+            End With
+
+            SToolStripLabel.Text = iPDataGrid.RowCount & " Items"
+            iPDataGrid.ClearSelection()
+
+            If iPDataGrid.RowCount = 0 Then
+                NoResultsLabel.Visible = True
+            Else
+                NoResultsLabel.Visible = False
+            End If
 
         End If
         ' Restores the cursor on every path that reaches here, including empty text and no option
