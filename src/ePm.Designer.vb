@@ -50,7 +50,7 @@ Partial Class ePm
         Me.SplitContainer8 = New System.Windows.Forms.SplitContainer()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.LinkLabel1 = New System.Windows.Forms.LinkLabel()
-        Me.ListBox1 = New System.Windows.Forms.DataGridView()
+        Me.LibraryDataGridView = New System.Windows.Forms.DataGridView()
         Me.iLToolStrip = New System.Windows.Forms.ToolStrip()
         Me.ILToolStripLabel = New System.Windows.Forms.ToolStripLabel()
         Me.iLAdd2PToolStripButton = New System.Windows.Forms.ToolStripButton()
@@ -95,7 +95,7 @@ Partial Class ePm
         Me.SplitContainer8.Panel1.SuspendLayout()
         Me.SplitContainer8.Panel2.SuspendLayout()
         Me.SplitContainer8.SuspendLayout()
-        CType(Me.ListBox1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LibraryDataGridView, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.iLToolStrip.SuspendLayout()
         Me.SplitContainer4.Panel1.SuspendLayout()
         Me.SplitContainer4.Panel2.SuspendLayout()
@@ -434,7 +434,7 @@ Partial Class ePm
         '
         Me.SplitContainer8.Panel1.Controls.Add(Me.Label2)
         Me.SplitContainer8.Panel1.Controls.Add(Me.LinkLabel1)
-        Me.SplitContainer8.Panel1.Controls.Add(Me.ListBox1)
+        Me.SplitContainer8.Panel1.Controls.Add(Me.LibraryDataGridView)
         '
         'SplitContainer8.Panel2
         '
@@ -467,17 +467,17 @@ Partial Class ePm
         Me.LinkLabel1.Text = "Please Click here to browse for and load your iTunes Library..."
         Me.LinkLabel1.Visible = False
         '
-        'ListBox1
+        'LibraryDataGridView
         '
-        Me.ListBox1.AllowUserToAddRows = False
-        Me.ListBox1.AllowUserToResizeRows = False
+        Me.LibraryDataGridView.AllowUserToAddRows = False
+        Me.LibraryDataGridView.AllowUserToResizeRows = False
         DataGridViewCellStyle22.BackColor = System.Drawing.Color.FromArgb(CType(CType(241, Byte), Integer), CType(CType(245, Byte), Integer), CType(CType(250, Byte), Integer))
-        Me.ListBox1.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle22
-        Me.ListBox1.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
-        Me.ListBox1.BackgroundColor = System.Drawing.Color.White
-        Me.ListBox1.BorderStyle = System.Windows.Forms.BorderStyle.None
-        Me.ListBox1.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.SingleVertical
-        Me.ListBox1.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
+        Me.LibraryDataGridView.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle22
+        Me.LibraryDataGridView.AutoSizeColumnsMode = System.Windows.Forms.DataGridViewAutoSizeColumnsMode.Fill
+        Me.LibraryDataGridView.BackgroundColor = System.Drawing.Color.White
+        Me.LibraryDataGridView.BorderStyle = System.Windows.Forms.BorderStyle.None
+        Me.LibraryDataGridView.CellBorderStyle = System.Windows.Forms.DataGridViewCellBorderStyle.SingleVertical
+        Me.LibraryDataGridView.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
         DataGridViewCellStyle23.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle23.BackColor = System.Drawing.Color.FromArgb(CType(CType(218, Byte), Integer), CType(CType(218, Byte), Integer), CType(CType(212, Byte), Integer))
         DataGridViewCellStyle23.Font = New System.Drawing.Font("Lucida Sans Unicode", 8.25!)
@@ -485,13 +485,13 @@ Partial Class ePm
         DataGridViewCellStyle23.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle23.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle23.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.ListBox1.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle23
-        Me.ListBox1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.ListBox1.ContextMenuStrip = Me.IMLContextMenuStrip
-        Me.ListBox1.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.ListBox1.Location = New System.Drawing.Point(0, 0)
-        Me.ListBox1.Name = "ListBox1"
-        Me.ListBox1.ReadOnly = True
+        Me.LibraryDataGridView.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle23
+        Me.LibraryDataGridView.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
+        Me.LibraryDataGridView.ContextMenuStrip = Me.IMLContextMenuStrip
+        Me.LibraryDataGridView.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.LibraryDataGridView.Location = New System.Drawing.Point(0, 0)
+        Me.LibraryDataGridView.Name = "LibraryDataGridView"
+        Me.LibraryDataGridView.ReadOnly = True
         DataGridViewCellStyle24.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle24.BackColor = System.Drawing.Color.FromArgb(CType(CType(210, Byte), Integer), CType(CType(210, Byte), Integer), CType(CType(210, Byte), Integer))
         DataGridViewCellStyle24.Font = New System.Drawing.Font("Lucida Sans Unicode", 8.25!)
@@ -500,15 +500,15 @@ Partial Class ePm
         DataGridViewCellStyle24.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle24.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle24.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
-        Me.ListBox1.RowHeadersDefaultCellStyle = DataGridViewCellStyle24
-        Me.ListBox1.RowHeadersVisible = False
-        Me.ListBox1.RowHeadersWidth = 4
+        Me.LibraryDataGridView.RowHeadersDefaultCellStyle = DataGridViewCellStyle24
+        Me.LibraryDataGridView.RowHeadersVisible = False
+        Me.LibraryDataGridView.RowHeadersWidth = 4
         DataGridViewCellStyle25.BackColor = System.Drawing.Color.White
-        Me.ListBox1.RowsDefaultCellStyle = DataGridViewCellStyle25
-        Me.ListBox1.RowTemplate.Height = 17
-        Me.ListBox1.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
-        Me.ListBox1.Size = New System.Drawing.Size(503, 494)
-        Me.ListBox1.TabIndex = 23
+        Me.LibraryDataGridView.RowsDefaultCellStyle = DataGridViewCellStyle25
+        Me.LibraryDataGridView.RowTemplate.Height = 17
+        Me.LibraryDataGridView.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.LibraryDataGridView.Size = New System.Drawing.Size(503, 494)
+        Me.LibraryDataGridView.TabIndex = 23
         '
         'iLToolStrip
         '
@@ -867,7 +867,7 @@ Partial Class ePm
         Me.SplitContainer8.Panel2.ResumeLayout(False)
         Me.SplitContainer8.Panel2.PerformLayout()
         Me.SplitContainer8.ResumeLayout(False)
-        CType(Me.ListBox1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LibraryDataGridView, System.ComponentModel.ISupportInitialize).EndInit()
         Me.iLToolStrip.ResumeLayout(False)
         Me.iLToolStrip.PerformLayout()
         Me.SplitContainer4.Panel1.ResumeLayout(False)

@@ -91,24 +91,24 @@ Partial Public Class ePm
                 iTable.Rows.Add(pRow)
             Next
             'Display playlist in the DataGridView by binding a DataTable to a DataGridView 
-            ListBox1.DataSource = iTable
+            LibraryDataGridView.DataSource = iTable
             ' Grid columns only exist once the DataSource is set, so these settings must come
             ' after binding.
-            With ListBox1
+            With LibraryDataGridView
                 .Columns("Name").Width = 300
                 .Columns("Genre").Width = 75
                 .Columns("Time").Visible = False
                 .Columns("Location").Visible = False
             End With
-            ILToolStripLabel.Text = ListBox1.RowCount & " Items"
+            ILToolStripLabel.Text = LibraryDataGridView.RowCount & " Items"
             ' Binding selects the first row by default. This leaves no row highlighted.
-            Me.ListBox1.ClearSelection()
+            Me.LibraryDataGridView.ClearSelection()
             Me.Cursor = Cursors.Default
             SLTextBox.Focus()
             Me.Show()
             ' Label2 is shown only when the file exists but yields no rows. The missing-file
             ' branch hides it.
-            If ListBox1.RowCount = 0 Then Label2.Visible = True
+            If LibraryDataGridView.RowCount = 0 Then Label2.Visible = True
         End If
         ' This runs on both branches, but not after a load error above.
         iTunesFileLocator.BringToFront()

@@ -6,7 +6,7 @@ Partial Public Class ePm
 
     ''' <summary>
     ''' Copies each selected search row into ptable; the other add handlers repeat this against
-    ''' iPDataGrid or ListBox1 and must stay in step with it.
+    ''' iPDataGrid or LibraryDataGridView and must stay in step with it.
     ''' </summary>
     Private Sub AddTPToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddTPToolStripButton.Click
         For x = 0 To (iPDataGrid.RowCount - 1)
@@ -128,16 +128,16 @@ Partial Public Class ePm
         End If
     End Sub
 
-    Private Sub ListBox1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles ListBox1.CellDoubleClick
-        For x = 0 To (ListBox1.RowCount - 1)
+    Private Sub ListBox1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles LibraryDataGridView.CellDoubleClick
+        For x = 0 To (LibraryDataGridView.RowCount - 1)
 
-            If (ListBox1.Rows(x).Selected = True) Then
-                Dim strName As String = ListBox1.Rows(x).Cells("Name").Value.ToString
-                Dim strTime As String = ListBox1.Rows(x).Cells("Time").Value.ToString
-                Dim strArtist As String = ListBox1.Rows(x).Cells("Artist").Value.ToString
-                Dim strAlbum As String = ListBox1.Rows(x).Cells("Album").Value.ToString
-                Dim strGenre As String = ListBox1.Rows(x).Cells("Genre").Value.ToString
-                Dim strLocation As String = ListBox1.Rows(x).Cells("Location").Value.ToString
+            If (LibraryDataGridView.Rows(x).Selected = True) Then
+                Dim strName As String = LibraryDataGridView.Rows(x).Cells("Name").Value.ToString
+                Dim strTime As String = LibraryDataGridView.Rows(x).Cells("Time").Value.ToString
+                Dim strArtist As String = LibraryDataGridView.Rows(x).Cells("Artist").Value.ToString
+                Dim strAlbum As String = LibraryDataGridView.Rows(x).Cells("Album").Value.ToString
+                Dim strGenre As String = LibraryDataGridView.Rows(x).Cells("Genre").Value.ToString
+                Dim strLocation As String = LibraryDataGridView.Rows(x).Cells("Location").Value.ToString
                 ptable.Rows.Add(strName, strTime, strArtist, strAlbum, strGenre, strLocation)
             End If
             NPDataGridView.DataSource = ptable
@@ -151,8 +151,8 @@ Partial Public Class ePm
         Next
     End Sub
 
-    Private Sub ListBox1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBox1.LostFocus
-        ListBox1.ClearSelection()
+    Private Sub ListBox1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles LibraryDataGridView.LostFocus
+        LibraryDataGridView.ClearSelection()
     End Sub
 
     Private Sub NPDataGridView_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles NPDataGridView.LostFocus
@@ -183,15 +183,15 @@ Partial Public Class ePm
     End Sub
 
     Private Sub iLAdd2PToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iLAdd2PToolStripButton.Click
-        For x = 0 To (ListBox1.RowCount - 1)
+        For x = 0 To (LibraryDataGridView.RowCount - 1)
 
-            If (ListBox1.Rows(x).Selected = True) Then
-                Dim strName As String = ListBox1.Rows(x).Cells("Name").Value.ToString
-                Dim strTime As String = ListBox1.Rows(x).Cells("Time").Value.ToString
-                Dim strArtist As String = ListBox1.Rows(x).Cells("Artist").Value.ToString
-                Dim strAlbum As String = ListBox1.Rows(x).Cells("Album").Value.ToString
-                Dim strGenre As String = ListBox1.Rows(x).Cells("Genre").Value.ToString
-                Dim strLocation As String = ListBox1.Rows(x).Cells("Location").Value.ToString
+            If (LibraryDataGridView.Rows(x).Selected = True) Then
+                Dim strName As String = LibraryDataGridView.Rows(x).Cells("Name").Value.ToString
+                Dim strTime As String = LibraryDataGridView.Rows(x).Cells("Time").Value.ToString
+                Dim strArtist As String = LibraryDataGridView.Rows(x).Cells("Artist").Value.ToString
+                Dim strAlbum As String = LibraryDataGridView.Rows(x).Cells("Album").Value.ToString
+                Dim strGenre As String = LibraryDataGridView.Rows(x).Cells("Genre").Value.ToString
+                Dim strLocation As String = LibraryDataGridView.Rows(x).Cells("Location").Value.ToString
                 ptable.Rows.Add(strName, strTime, strArtist, strAlbum, strGenre, strLocation)
             End If
             NPDataGridView.DataSource = ptable
@@ -240,14 +240,14 @@ Partial Public Class ePm
     End Sub
 
     Private Sub iLAdd2NPToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles iLAdd2NPToolStripMenuItem.Click
-        For x = 0 To (ListBox1.RowCount - 1)
-            If (ListBox1.Rows(x).Selected = True) Then
-                Dim strName As String = ListBox1.Rows(x).Cells("Name").Value.ToString
-                Dim strTime As String = ListBox1.Rows(x).Cells("Time").Value.ToString
-                Dim strArtist As String = ListBox1.Rows(x).Cells("Artist").Value.ToString
-                Dim strAlbum As String = ListBox1.Rows(x).Cells("Album").Value.ToString
-                Dim strGenre As String = ListBox1.Rows(x).Cells("Genre").Value.ToString
-                Dim strLocation As String = ListBox1.Rows(x).Cells("Location").Value.ToString
+        For x = 0 To (LibraryDataGridView.RowCount - 1)
+            If (LibraryDataGridView.Rows(x).Selected = True) Then
+                Dim strName As String = LibraryDataGridView.Rows(x).Cells("Name").Value.ToString
+                Dim strTime As String = LibraryDataGridView.Rows(x).Cells("Time").Value.ToString
+                Dim strArtist As String = LibraryDataGridView.Rows(x).Cells("Artist").Value.ToString
+                Dim strAlbum As String = LibraryDataGridView.Rows(x).Cells("Album").Value.ToString
+                Dim strGenre As String = LibraryDataGridView.Rows(x).Cells("Genre").Value.ToString
+                Dim strLocation As String = LibraryDataGridView.Rows(x).Cells("Location").Value.ToString
                 ptable.Rows.Add(strName, strTime, strArtist, strAlbum, strGenre, strLocation)
 
             End If

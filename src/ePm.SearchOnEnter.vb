@@ -5,7 +5,7 @@ Partial Public Class ePm
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Searches the library grid ListBox1 when Enter is pressed and shows the matches in
+    ''' Searches LibraryDataGridView when Enter is pressed and shows the matches in
     ''' iPDataGrid. The first checked radio button among All, Name, Artist, Album and Genre picks
     ''' the fields searched, and if none is checked nothing is searched. Query and fields are
     ''' lowercased and stripped of accents before a substring test.
@@ -62,7 +62,7 @@ Partial Public Class ePm
                     Dim SearchStr As String = sb.ToString()
 
                     'begin loop here
-                    For Each row In ListBox1.Rows
+                    For Each row In LibraryDataGridView.Rows
                         ' Each of these cells must hold a value, because a Nothing value makes
                         ' ToString throw.
                         Dim trackName As String = row.Cells("Name").Value.ToString
@@ -207,7 +207,7 @@ Partial Public Class ePm
                     Dim SearchStr As String = sb.ToString()
 
                     'begin loop here
-                    For Each row In ListBox1.Rows
+                    For Each row In LibraryDataGridView.Rows
                         ' Only Name is normalized, but all six cells are copied for a match below,
                         ' so each must hold a value.
                         Dim trackName As String = row.Cells("Name").Value.ToString
@@ -293,7 +293,7 @@ Partial Public Class ePm
                     Dim SearchStr As String = sb.ToString()
 
                     'begin loop here
-                    For Each row In ListBox1.Rows
+                    For Each row In LibraryDataGridView.Rows
 
                         ' Only Artist is normalized, but all six cells are copied for a match, so
                         ' each must hold a value.
@@ -382,7 +382,7 @@ Partial Public Class ePm
                     Dim SearchStr As String = sb.ToString()
 
                     'begin loop here
-                    For Each row In ListBox1.Rows
+                    For Each row In LibraryDataGridView.Rows
 
                         ' Only Album is normalized, but all six cells are copied for a match, so
                         ' each must hold a value.
@@ -472,7 +472,7 @@ Partial Public Class ePm
                     Dim SearchStr As String = sb.ToString()
 
                     'begin loop here
-                    For Each row In ListBox1.Rows
+                    For Each row In LibraryDataGridView.Rows
 
                         ' Only Genre is normalized, but all six cells are copied for a match, so
                         ' each must hold a value.

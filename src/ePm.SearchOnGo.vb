@@ -47,7 +47,7 @@ Partial Public Class ePm
             Dim LookFor_Sanitized As String = sbLookFor.ToString
 
             ' Every library row is tested, and matches are appended in library order.
-            For Each Row In ListBox1.Rows
+            For Each Row In LibraryDataGridView.Rows
                 ' Every row needs a non-Nothing Value in these cells, or ToString throws. Row is
                 ' late-bound, so a misspelled column name fails only at run time.
                 Dim MatchItemName As String = Row.Cells("Name").Value.ToString
@@ -180,7 +180,7 @@ Partial Public Class ePm
             Dim LookFor_Sanitized As String = sbLookFor.ToString
 
             'row item matchers
-            For Each Row In ListBox1.Rows
+            For Each Row In LibraryDataGridView.Rows
                 Dim MatchItemName As String = Row.Cells("Name").Value.ToString
 
                 'name
@@ -253,7 +253,7 @@ Partial Public Class ePm
             Dim LookFor_Sanitized As String = sbLookFor.ToString
 
             'row item matchers
-            For Each Row In ListBox1.Rows
+            For Each Row In LibraryDataGridView.Rows
                 Dim MatchItemArtist As String = Row.Cells("Artist").Value.ToString
 
                 'artist
@@ -326,7 +326,7 @@ Partial Public Class ePm
             Dim LookFor_Sanitized As String = sbLookFor.ToString
 
             'row item matchers
-            For Each Row In ListBox1.Rows
+            For Each Row In LibraryDataGridView.Rows
                 Dim MatchItemAlbum As String = Row.Cells("Album").Value.ToString
 
                 'album
@@ -399,7 +399,7 @@ Partial Public Class ePm
             Dim LookFor_Sanitized As String = sbLookFor.ToString
 
             'row item matchers
-            For Each Row In ListBox1.Rows
+            For Each Row In LibraryDataGridView.Rows
                 Dim MatchItemGenre As String = Row.Cells("Genre").Value.ToString
 
                 'genre

@@ -51,10 +51,7 @@ Partial Public Class ePm
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents SplitContainer8 As System.Windows.Forms.SplitContainer
-    ''' <summary>
-    ''' Despite its name, this field is a DataGridView, so only grid members apply to it.
-    ''' </summary>
-    Friend WithEvents ListBox1 As System.Windows.Forms.DataGridView
+    Friend WithEvents LibraryDataGridView As System.Windows.Forms.DataGridView
     Friend WithEvents iLToolStrip As System.Windows.Forms.ToolStrip
     Friend WithEvents ILToolStripLabel As System.Windows.Forms.ToolStripLabel
     Friend WithEvents iLAdd2PToolStripButton As System.Windows.Forms.ToolStripButton

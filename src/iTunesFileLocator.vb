@@ -85,8 +85,8 @@ Public Class iTunesFileLocator
             dt.Rows.Add(r)
         Next
         'puts libary into datagridview
-        ePm.ListBox1.DataSource = dt
-        With (ePm.ListBox1)
+        ePm.LibraryDataGridView.DataSource = dt
+        With (ePm.LibraryDataGridView)
             'adjust columns
             .Columns("Name").Width = 300
             .Columns("Genre").Width = 75
@@ -95,9 +95,9 @@ Public Class iTunesFileLocator
             .Columns("Location").Visible = False
         End With
         'set items status
-        ePm.ILToolStripLabel.Text = ePm.ListBox1.RowCount & " Items"
+        ePm.ILToolStripLabel.Text = ePm.LibraryDataGridView.RowCount & " Items"
         'clear selection
-        ePm.ListBox1.ClearSelection()
+        ePm.LibraryDataGridView.ClearSelection()
 
         Cursor = Cursors.Default
 

@@ -29,7 +29,7 @@ Public Class ePmTests
         PutLibrary(Library)
         Dim rows As String() = Nothing, count As String = Nothing, link As Boolean
         Later(Sub()
-                  rows = Names(Forms.ePm.ListBox1)
+                  rows = Names(Forms.ePm.LibraryDataGridView)
                   count = Forms.ePm.ILToolStripLabel.Text
                   link = Forms.ePm.LinkLabel1.Visible
                   Application.OpenForms(0).Close()
@@ -70,7 +70,7 @@ Public Class ePmTests
         Assert.Equal(Cursors.Default, loader.Cursor)
         loader.TextBox1.Text = LibraryFile
         loader.OKButton.PerformClick()
-        Assert.Equal(AllTracks, Names(f.ListBox1))
+        Assert.Equal(AllTracks, Names(f.LibraryDataGridView))
         Assert.Equal("4 Items", f.ILToolStripLabel.Text)
         Assert.False(f.LinkLabel1.Visible)
         Assert.True(loader.IsDisposed)
@@ -115,9 +115,9 @@ Public Class ePmTests
     <InlineData("iPDataGrid", "AddTPToolStripButton", "Road Home")>
     <InlineData("iPDataGrid", "SRAdd2NPToolStripMenuItem", "Road Home")>
     <InlineData("iPDataGrid", "double-click", "Road Home")>
-    <InlineData("ListBox1", "iLAdd2PToolStripButton", "Café Blue")>
-    <InlineData("ListBox1", "iLAdd2NPToolStripMenuItem", "Café Blue")>
-    <InlineData("ListBox1", "double-click", "Café Blue")>
+    <InlineData("LibraryDataGridView", "iLAdd2PToolStripButton", "Café Blue")>
+    <InlineData("LibraryDataGridView", "iLAdd2NPToolStripMenuItem", "Café Blue")>
+    <InlineData("LibraryDataGridView", "double-click", "Café Blue")>
     Sub Add_SelectedRowGoesToThePlaylist(grid As String, how As String, expected As String)
         Dim f = StartWith(Library)
         SearchWithEnter(f, "cafe")
@@ -140,7 +140,7 @@ Public Class ePmTests
     <Fact>
     Sub Remove_ButtonAndDoubleClickTakeTheSelectedRowOff()
         Dim f = StartWith(Library)
-        f.ListBox1.SelectAll()
+        f.LibraryDataGridView.SelectAll()
         f.iLAdd2PToolStripButton.PerformClick()
         f.NPDataGridView.Rows(0).Selected = True
         f.NPRFPToolStripButton.PerformClick()
@@ -154,8 +154,8 @@ Public Class ePmTests
     <Fact>
     Sub Export_WritesTheTabSeparatedPlaylistToTheChosenFile()
         Dim f = StartWith(Library)
-        f.ListBox1.Rows(0).Selected = True
-        f.ListBox1.Rows(3).Selected = True
+        f.LibraryDataGridView.Rows(0).Selected = True
+        f.LibraryDataGridView.Rows(3).Selected = True
         f.iLAdd2PToolStripButton.PerformClick()
         Dim target = Path.Combine(Path.GetDirectoryName(LibraryPath), Guid.NewGuid().ToString() & ".txt")
         Later(Sub()
@@ -182,7 +182,7 @@ Public Class ePmTests
         f.ClearSearchToolStripMenuItem.PerformClick()
         Assert.Empty(Names(f.iPDataGrid))
         Assert.Equal("0 Items", f.SToolStripLabel.Text)
-        f.ListBox1.Rows(0).Selected = True
+        f.LibraryDataGridView.Rows(0).Selected = True
         f.iLAdd2PToolStripButton.PerformClick()
         f.ClearPlaylistToolStripMenuItem.PerformClick()
         Assert.Empty(Names(f.NPDataGridView))
