@@ -59,33 +59,27 @@ Partial Public Class ePm
                 Dim songLocationNode As XmlNode = xNodeList.Item(j).SelectSingleNode("key[.='Location']")
                 'Insert song name into table if the node contains it.
                 If Not (songNameNode Is Nothing) Then
-                    Dim _song As String = songNameNode.NextSibling.InnerText
-                    pRow("Name") = _song
+                    pRow("Name") = songNameNode.NextSibling.InnerText
                 End If
                 'Insert song duration into table if the node contains it. 
                 If Not (songTimeNode Is Nothing) Then
-                    Dim _time As String = songTimeNode.NextSibling.InnerText
-                    pRow("Time") = _time
+                    pRow("Time") = songTimeNode.NextSibling.InnerText
                 End If
                 'Insert song artists into table if the node contains it. 
                 If Not (songArtistNode Is Nothing) Then
-                    Dim _artist As String = songArtistNode.NextSibling.InnerText
-                    pRow("Artist") = _artist
+                    pRow("Artist") = songArtistNode.NextSibling.InnerText
                 End If
                 'Insert song album name into table if the node contains it. 
                 If Not (songAlbumNode Is Nothing) Then
-                    Dim _album As String = songAlbumNode.NextSibling.InnerText
-                    pRow("Album") = _album
+                    pRow("Album") = songAlbumNode.NextSibling.InnerText
                 End If
                 'Insert song genre name into table if the node contains it. 
                 If Not (songGenreNode Is Nothing) Then
-                    Dim _genre As String = songGenreNode.NextSibling.InnerText
-                    pRow("Genre") = _genre
+                    pRow("Genre") = songGenreNode.NextSibling.InnerText
                 End If
                 'Insert song location into table if the node contains it. 
                 If Not (songLocationNode Is Nothing) Then
-                    Dim _location As String = songLocationNode.NextSibling.InnerText
-                    pRow("Location") = _location
+                    pRow("Location") = songLocationNode.NextSibling.InnerText
                 End If
                 'Add song row into dataTable 
                 iTable.Rows.Add(pRow)

@@ -6,7 +6,7 @@ Public Class iTunesFileLocator
         Dim s As New OpenFileDialog
         s.Filter = "XML Files|*.xml"
         If s.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            TextBox1.Text = s.FileName.ToString
+            TextBox1.Text = s.FileName
         End If
         Cursor = Cursors.Default
     End Sub
@@ -59,34 +59,28 @@ Public Class iTunesFileLocator
             Dim LocationNode As XmlNode = Tracks.Item(i).SelectSingleNode("key[.='Location']")
             ' A track without a given key leaves that cell as DBNull rather than an empty string.
             If NameNode IsNot Nothing Then
-                Dim namer As String = NameNode.NextSibling.InnerText
-                r.Item("Name") = namer
+                r.Item("Name") = NameNode.NextSibling.InnerText
             End If
             If TimeNode IsNot Nothing Then
-                Dim timer As String = TimeNode.NextSibling.InnerText
-                r.Item("Time") = timer
+                r.Item("Time") = TimeNode.NextSibling.InnerText
             End If
             If ArtistNode IsNot Nothing Then
-                Dim arter As String = ArtistNode.NextSibling.InnerText
-                r.Item("Artist") = arter
+                r.Item("Artist") = ArtistNode.NextSibling.InnerText
             End If
             If AlbumNode IsNot Nothing Then
-                Dim alber As String = AlbumNode.NextSibling.InnerText
-                r.Item("Album") = alber
+                r.Item("Album") = AlbumNode.NextSibling.InnerText
             End If
             If GenreNode IsNot Nothing Then
-                Dim genrer As String = GenreNode.NextSibling.InnerText
-                r.Item("Genre") = genrer
+                r.Item("Genre") = GenreNode.NextSibling.InnerText
             End If
             If LocationNode IsNot Nothing Then
-                Dim locater As String = LocationNode.NextSibling.InnerText
-                r.Item("Location") = locater
+                r.Item("Location") = LocationNode.NextSibling.InnerText
             End If
             dt.Rows.Add(r)
         Next
         'puts libary into datagridview
         ePm.LibraryDataGridView.DataSource = dt
-        With (ePm.LibraryDataGridView)
+        With ePm.LibraryDataGridView
             'adjust columns
             .Columns("Name").Width = 300
             .Columns("Genre").Width = 75
