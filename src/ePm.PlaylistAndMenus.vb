@@ -44,7 +44,7 @@ Partial Public Class ePm
     ''' Writes the playlist as tab-separated text with a header line and one CRLF-ended line per
     ''' visible row.
     ''' </summary>
-    Private Sub EToolStripButton_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EToolStripButton.Click
+    Private Sub EToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EToolStripButton.Click
         ' Column order here must match the cell order below, or headers and values no longer line
         ' up.
         RichTextBox.Text = "Name" & vbTab & "Time" & vbTab & "Artist" & vbTab & "Album" & vbTab & "Genre" & vbTab & "Location" & vbCrLf
@@ -84,7 +84,7 @@ Partial Public Class ePm
 
     End Sub
 
-    Private Sub ClearToolStripButton_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearToolStripButton.Click
+    Private Sub ClearToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClearToolStripButton.Click
         ' DataSource is typed Object, so clear() is bound at run time; the bound source must have
         ' a Clear method.
         iPDataGrid.DataSource.clear()
@@ -159,7 +159,7 @@ Partial Public Class ePm
         NPDataGridView.ClearSelection()
     End Sub
 
-    Private Sub iPDatagrid_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles iPDataGrid.LostFocus
+    Private Sub iPDataGrid_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles iPDataGrid.LostFocus
         iPDataGrid.ClearSelection()
     End Sub
 
