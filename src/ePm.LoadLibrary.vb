@@ -1,6 +1,4 @@
 Imports System.Xml
-Imports System.IO
-Imports System.IO.File
 Partial Public Class ePm
     Inherits System.Windows.Forms.Form
 

@@ -1,5 +1,4 @@
 Imports System.Text
-Imports System.Runtime.InteropServices
 
 Partial Public Class ePm
     Inherits System.Windows.Forms.Form

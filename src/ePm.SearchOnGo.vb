@@ -1,7 +1,4 @@
-Imports System.Xml.Serialization
 Imports System.Windows.Forms
-Imports System.Text
-Imports System.Text.RegularExpressions.Regex
 
 Partial Public Class ePm
     Inherits System.Windows.Forms.Form
