@@ -82,10 +82,7 @@ Partial Public Class ePm
                             End If
                         Next i
                         'removes values from albumstring
-                        Dim albumString As String = artist
-                        ' This builder is filled from the artist value, and the one below from the
-                        ' album value. All four cleaned strings are only joined with Or, so the
-                        ' match result is the same either way.
+                        Dim albumString As String = album
                         Dim stralbumFormD As [String] = albumString.ToLower().Normalize(System.Text.NormalizationForm.FormD)
                         Dim sbalbum As StringBuilder = New StringBuilder()
                         For i As Integer = 0 To stralbumFormD.Length - 1
@@ -95,7 +92,7 @@ Partial Public Class ePm
                             End If
                         Next i
                         'removes values from artiststring
-                        Dim artistString As String = album
+                        Dim artistString As String = artist
                         Dim strArtistFormD As [String] = artistString.ToLower().Normalize(System.Text.NormalizationForm.FormD)
                         Dim sbartist As StringBuilder = New StringBuilder()
                         For i As Integer = 0 To strArtistFormD.Length - 1
@@ -117,17 +114,17 @@ Partial Public Class ePm
 
                         ' Both sides are lowercase with marks removed, so the ordinal Contains
                         ' below acts as a case- and accent-insensitive substring test.
-                        Dim CleanupLCASE As String = sbname.ToString()
-                        Dim CleanupLCASE2 As String = sbalbum.ToString()
-                        Dim CleanupLCASE3 As String = sbartist.ToString()
-                        Dim CleanupLCASE4 As String = sbgenre.ToString()
+                        Dim CleanupName As String = sbname.ToString()
+                        Dim CleanupAlbum As String = sbalbum.ToString()
+                        Dim CleanupArtist As String = sbartist.ToString()
+                        Dim CleanupGenre As String = sbgenre.ToString()
 
                         'runs the search
                         If SearchStr = "" Then
                         Else
                             ' Or evaluates all four Contains calls. The row is added once even if
                             ' several fields match.
-                            If CleanupLCASE.Contains(SearchStr) Or CleanupLCASE2.Contains(SearchStr) Or CleanupLCASE3.Contains(SearchStr) Or CleanupLCASE4.Contains(SearchStr) Then
+                            If CleanupName.Contains(SearchStr) Or CleanupAlbum.Contains(SearchStr) Or CleanupArtist.Contains(SearchStr) Or CleanupGenre.Contains(SearchStr) Then
                                 Dim pulledName As String = row.Cells("Name").Value.ToString
                                 Dim pulledTime As String = row.Cells("Time").Value.ToString
                                 Dim pulledArtist As String = row.Cells("Artist").Value.ToString
@@ -221,12 +218,12 @@ Partial Public Class ePm
                             End If
                         Next i
 
-                        Dim CleanupLCASE As String = sbname.ToString()
+                        Dim CleanupName As String = sbname.ToString()
 
                         'runs the search
                         If SearchStr = "" Then
                         Else
-                            If CleanupLCASE.Contains(SearchStr) Then
+                            If CleanupName.Contains(SearchStr) Then
                                 Dim pulledName As String = row.Cells("Name").Value.ToString
                                 Dim pulledTime As String = row.Cells("Time").Value.ToString
                                 Dim pulledArtist As String = row.Cells("Artist").Value.ToString
@@ -307,14 +304,14 @@ Partial Public Class ePm
                                 sbArtist.Append(strArtistFormD(i))
                             End If
                         Next i
-                        Dim CleanupLCASE3 As String = sbArtist.ToString()
+                        Dim CleanupArtist As String = sbArtist.ToString()
 
                         'runs the search
                         If SearchStr = "" Then
                         Else
 
 
-                            If CleanupLCASE3.Contains(SearchStr) Then
+                            If CleanupArtist.Contains(SearchStr) Then
                                 Dim pulledName As String = row.Cells("Name").Value.ToString
                                 Dim pulledTime As String = row.Cells("Time").Value.ToString
                                 Dim pulledArtist As String = row.Cells("Artist").Value.ToString
@@ -396,14 +393,14 @@ Partial Public Class ePm
                                 sbalbum.Append(stralbumFormD(i))
                             End If
                         Next i
-                        Dim CleanupLCASE2 As String = sbalbum.ToString()
+                        Dim CleanupAlbum As String = sbalbum.ToString()
 
                         'runs the search
                         If SearchStr = "" Then
                         Else
 
 
-                            If CleanupLCASE2.Contains(SearchStr) Then
+                            If CleanupAlbum.Contains(SearchStr) Then
                                 Dim pulledName As String = row.Cells("Name").Value.ToString
                                 Dim pulledTime As String = row.Cells("Time").Value.ToString
                                 Dim pulledArtist As String = row.Cells("Artist").Value.ToString
@@ -486,14 +483,14 @@ Partial Public Class ePm
                                 sbgenre.Append(strGenreFormD(i))
                             End If
                         Next i
-                        Dim CleanupLCASE4 As String = sbgenre.ToString()
+                        Dim CleanupGenre As String = sbgenre.ToString()
 
                         'runs the search
                         If SearchStr = "" Then
                         Else
 
 
-                            If CleanupLCASE4.Contains(SearchStr) Then
+                            If CleanupGenre.Contains(SearchStr) Then
                                 Dim pulledName As String = row.Cells("Name").Value.ToString
                                 Dim pulledTime As String = row.Cells("Time").Value.ToString
                                 Dim pulledArtist As String = row.Cells("Artist").Value.ToString
