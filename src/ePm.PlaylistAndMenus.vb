@@ -128,7 +128,7 @@ Partial Public Class ePm
         End If
     End Sub
 
-    Private Sub ListBox1_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles LibraryDataGridView.CellDoubleClick
+    Private Sub LibraryDataGridView_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles LibraryDataGridView.CellDoubleClick
         For x = 0 To (LibraryDataGridView.RowCount - 1)
 
             If (LibraryDataGridView.Rows(x).Selected = True) Then
@@ -151,7 +151,7 @@ Partial Public Class ePm
         Next
     End Sub
 
-    Private Sub ListBox1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles LibraryDataGridView.LostFocus
+    Private Sub LibraryDataGridView_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles LibraryDataGridView.LostFocus
         LibraryDataGridView.ClearSelection()
     End Sub
 
